@@ -83,7 +83,7 @@ Public Class frmTesting
         Dim working_dir As String = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData + "\bbm_mods"
         Try
             txtLogs.Text &= vbCrLf
-            Dim javaArguments As String = Arguments
+            Dim javaArguments As String = "-jar """ & Path.GetFullPath(PathToProgram) & """ " & Arguments
 
             Dim processJava As New Process
             Dim outputLine As String
@@ -93,7 +93,7 @@ Public Class frmTesting
             processJava.StartInfo.RedirectStandardOutput = True
             processJava.StartInfo.RedirectStandardError = True
             processJava.StartInfo.WorkingDirectory = working_dir
-            processJava.StartInfo.FileName = PathToProgram
+            processJava.StartInfo.FileName = Environment.GetEnvironmentVariable("JAVA_HOME") & "\bin\java"
             processJava.StartInfo.Arguments = javaArguments
 
             ' -- No Window
@@ -102,7 +102,7 @@ Public Class frmTesting
             processJava.Start()
 
             ' -- Get Output
-            While (Not processJava.HasExited)
+            While Not processJava.StandardOutput.EndOfStream
                 outputLine = processJava.StandardOutput.ReadLine()
                 If Not String.IsNullOrEmpty(outputLine) Then
                     ' -- Output the Text
