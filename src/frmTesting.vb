@@ -107,7 +107,7 @@ Public Class frmTesting
                 If Not String.IsNullOrEmpty(outputLine) Then
                     ' -- Output the Text
                 End If
-                ' Empty and Nothing lines still add a line break to the log.
+                ' Empty lines still add a line break to the log.
                 txtLogs.Text &= outputLine & vbCrLf
                 Application.DoEvents() ' allow for other events... example, don't lock the app.
             End While
