@@ -100,6 +100,8 @@ Public Class frmTesting
             processJava.StartInfo.CreateNoWindow = True
             ' -- Run the java file.
             processJava.Start()
+            ' -- Drain standard error in the background so a full pipe can't block the tool.
+            processJava.BeginErrorReadLine()
 
             ' -- Get Output
             While Not processJava.StandardOutput.EndOfStream
@@ -111,6 +113,9 @@ Public Class frmTesting
                 txtLogs.Text &= outputLine & vbCrLf
                 Application.DoEvents() ' allow for other events... example, don't lock the app.
             End While
+            ' -- Let the error reader finish, then release the process.
+            processJava.WaitForExit()
+            processJava.Dispose()
 
             txtLogs.Text &= "Completed."
             ' -- Everything worked

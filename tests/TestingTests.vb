@@ -6,7 +6,8 @@ Public Class TestingTests
         Dim modFolder = Path.Combine(appData, "bbm_mods")
         Dim java = Path.Combine(modFolder, "jdk1.7.0", "bin", "java")
         Directory.CreateDirectory(Path.GetDirectoryName(java))
-        File.WriteAllText(java, "#!/bin/sh" & vbLf & "printf '%s\n' ""args: $*"" ""dir: $PWD"" ""home: $JAVA_HOME""" & vbLf)
+        ' It first writes more to standard error than a pipe holds, which must not hang the form.
+        File.WriteAllText(java, "#!/bin/sh" & vbLf & "head -c 300000 /dev/zero >&2" & vbLf & "printf '%s\n' ""args: $*"" ""dir: $PWD"" ""home: $JAVA_HOME""" & vbLf)
         Process.Start("chmod", "+x """ & java & """").WaitForExit()
         Try
             Dim logs As String = Nothing
