@@ -25,7 +25,7 @@ Partial Class frmInstruction
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmInstruction))
         Me.HeadingLabel = New System.Windows.Forms.Label()
         Me.SubtitleLabel = New System.Windows.Forms.Label()
-        Me.WarningLabel = New System.Windows.Forms.Label()
+        Me.GamePathLabel = New System.Windows.Forms.Label()
         Me.CloseButton = New System.Windows.Forms.Button()
         Me.DetailsLabel = New System.Windows.Forms.Label()
         Me.SuspendLayout()
@@ -48,16 +48,16 @@ Partial Class frmInstruction
         Me.SubtitleLabel.TabIndex = 1
         Me.SubtitleLabel.Text = "Game Mod Path Detected: "
         '
-        'WarningLabel
+        'GamePathLabel
         '
-        Me.WarningLabel.AutoSize = True
-        Me.WarningLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 16.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.WarningLabel.ForeColor = System.Drawing.Color.Red
-        Me.WarningLabel.Location = New System.Drawing.Point(90, 127)
-        Me.WarningLabel.Name = "Label3"
-        Me.WarningLabel.Size = New System.Drawing.Size(77, 24)
-        Me.WarningLabel.TabIndex = 2
-        Me.WarningLabel.Text = "Label3"
+        Me.GamePathLabel.AutoSize = True
+        Me.GamePathLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 16.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GamePathLabel.ForeColor = System.Drawing.Color.Red
+        Me.GamePathLabel.Location = New System.Drawing.Point(90, 127)
+        Me.GamePathLabel.Name = "Label3"
+        Me.GamePathLabel.Size = New System.Drawing.Size(77, 24)
+        Me.GamePathLabel.TabIndex = 2
+        Me.GamePathLabel.Text = "Label3"
         '
         'CloseButton
         '
@@ -85,7 +85,7 @@ Partial Class frmInstruction
         Me.ControlBox = False
         Me.Controls.Add(Me.DetailsLabel)
         Me.Controls.Add(Me.CloseButton)
-        Me.Controls.Add(Me.WarningLabel)
+        Me.Controls.Add(Me.GamePathLabel)
         Me.Controls.Add(Me.SubtitleLabel)
         Me.Controls.Add(Me.HeadingLabel)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
@@ -98,7 +98,7 @@ Partial Class frmInstruction
     End Sub
     Friend WithEvents HeadingLabel As System.Windows.Forms.Label
     Friend WithEvents SubtitleLabel As System.Windows.Forms.Label
-    Friend WithEvents WarningLabel As System.Windows.Forms.Label
+    Friend WithEvents GamePathLabel As System.Windows.Forms.Label
     Friend WithEvents CloseButton As System.Windows.Forms.Button
     Friend WithEvents DetailsLabel As System.Windows.Forms.Label
 End Class

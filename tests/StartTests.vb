@@ -3,7 +3,7 @@ Public Class StartTests
     <Fact>
     Public Sub StartShowsTheModFolderNoticeThatUnderstandCloses()
         Dim notice As frmInstruction = Nothing
-        Dim warning As String = Nothing, details As String = Nothing, gamePath As String = Nothing
+        Dim shownPath As String = Nothing, details As String = Nothing, gamePath As String = Nothing
         Dim noticeModal As Boolean, noticeStillVisible As Boolean = True
         Dim onTick As EventHandler =
             Sub(sender, e)
@@ -12,7 +12,7 @@ Public Class StartTests
                     notice = Application.OpenForms.OfType(Of frmInstruction)().FirstOrDefault()
                     If notice Is Nothing Then Return
                     noticeModal = notice.Modal
-                    warning = notice.WarningLabel.Text
+                    shownPath = notice.GamePathLabel.Text
                     details = notice.DetailsLabel.Text
                     notice.CloseButton.PerformClick()
                 ElseIf main IsNot Nothing AndAlso main.Visible Then
@@ -32,7 +32,7 @@ Public Class StartTests
         Dim modFolder = Microsoft.VisualBasic.FileIO.SpecialDirectories.CurrentUserApplicationData & "\bbm_mods"
         Assert.Equal(modFolder, gamePath)
         Assert.True(noticeModal)
-        Assert.Equal(modFolder, warning)
+        Assert.Equal(modFolder, shownPath)
         Assert.Contains("apktool.jar", details)
         Assert.Contains("framework-res.apk", details)
         Assert.Contains("jdk1.7.0", details)
