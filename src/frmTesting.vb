@@ -77,9 +77,9 @@ Public Class frmTesting
 
     End Sub
     ''' <summary>
-    ''' WorkDir only labels the error message. The process always runs in the bbm_mods folder.
+    ''' ToolName labels the error message. The process always runs in the bbm_mods folder.
     ''' </summary>
-    Private Function RunThisJava(ByVal PathToProgram As String, ByVal Arguments As String, ByVal WorkDir As String) As Boolean
+    Private Function RunThisJava(ByVal PathToProgram As String, ByVal Arguments As String, ByVal ToolName As String) As Boolean
         Dim working_dir As String = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData + "\bbm_mods"
         Try
             txtLogs.Text &= vbCrLf
@@ -124,7 +124,7 @@ Public Class frmTesting
         Catch myError As Exception
 
             ' -- Error or Exception was thrown
-            MsgBox(WorkDir & ": " & myError.Message, MsgBoxStyle.Critical)
+            MsgBox(ToolName & ": " & myError.Message, MsgBoxStyle.Critical)
             Return False
         End Try
 
